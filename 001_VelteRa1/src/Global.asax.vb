@@ -1,0 +1,78 @@
+Imports System.Web
+Imports System.Web.SessionState
+Imports System.ComponentModel
+
+''' <summary>
+''' The brackets are needed because Global is a reserved word in Visual Basic.
+''' </summary>
+Public Class [Global]
+    Inherits System.Web.HttpApplication
+
+#Region " Component Designer Generated Code "
+
+    ' Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Component Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+    End Sub
+
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.  Do not modify it
+    'using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' ASP.NET finds these handlers by name, so renaming one silently stops it from running.
+    ''' </summary>
+    Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires when the application is started
+
+    End Sub
+
+    Sub Session_Start(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires when the session is started
+
+    End Sub
+
+    Sub Application_BeginRequest(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires at the beginning of each request
+
+    End Sub
+
+    Sub Application_AuthenticateRequest(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires upon attempting to authenticate the use
+
+    End Sub
+
+    ''' <summary>
+    ''' Being empty, it leaves the error uncleared, so the configured error page still applies.
+    ''' </summary>
+    Sub Application_Error(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires when an error occurs
+
+    End Sub
+
+    ''' <summary>
+    ''' This runs only for in-process session state, never with state server or SQL Server storage.
+    ''' </summary>
+    Sub Session_End(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires when the session ends
+
+    End Sub
+
+    Sub Application_End(ByVal sender As Object, ByVal e As EventArgs)
+        ' Fires when the application ends
+
+    End Sub
+
+End Class

@@ -1,0 +1,9 @@
+namespace CylerelGatewayProvider
+{
+	internal class cylerelgatewayresponse
+	{
+		public cylerelgatewayresponse()
+		{
+		}
+	}
+}
