@@ -1,0 +1,1 @@
+<%@ Application Inherits="VelteRa._1.Global" %>

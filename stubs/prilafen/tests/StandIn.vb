@@ -1,0 +1,38 @@
+' Test helper shared by the Visual Basic test projects: the address of the gateway stand-in and
+' the test-only calls that switch a gateway user to approve and read back its last request.
+Imports System.Collections.Generic
+Imports System.Net
+
+Public Module StandIn
+
+    Public Const Host As String = "http://localhost:8642"
+    Public Const Url As String = Host & "/prilafen/rox.asmx"
+
+    ''' <summary>A gateway user name no other test uses.</summary>
+    Public Function NewUser() As String
+        Return "test-" & Guid.NewGuid().ToString("N")
+    End Function
+
+    Public Sub Approve(ByVal user As String)
+        Using client As New WebClient()
+            client.DownloadString(Host & "/prilafen/testhook.ashx?approve=1&user=" & user)
+        End Using
+    End Sub
+
+    ''' <summary>The fields of the user's last request as the stand-in received them.</summary>
+    Public Function LastRequest(ByVal user As String) As Dictionary(Of String, String)
+        Using client As New WebClient()
+            Return Fields(client.DownloadString(Host & "/prilafen/testhook.ashx?user=" & user))
+        End Using
+    End Function
+
+    Public Function Fields(ByVal pairs As String) As Dictionary(Of String, String)
+        Dim result As New Dictionary(Of String, String)
+        For Each pair As String In pairs.Split("&"c)
+            Dim at As Integer = pair.IndexOf("="c)
+            If at > 0 Then result(pair.Substring(0, at)) = pair.Substring(at + 1)
+        Next
+        Return result
+    End Function
+
+End Module
