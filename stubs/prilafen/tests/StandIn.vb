@@ -1,7 +1,10 @@
-' Test helper shared by the Visual Basic test projects: the address of the gateway stand-in and
-' the test-only calls that switch a gateway user to approve and read back its last request.
+' Test helper shared by the Visual Basic test projects: the address of the gateway stand-in,
+' the test-only calls that switch a gateway user to approve and read back its last request, and
+' the shipped settings given to the part under test.
 Imports System.Collections.Generic
+Imports System.Configuration
 Imports System.Net
+Imports System.Reflection
 
 Public Module StandIn
 
@@ -34,5 +37,18 @@ Public Module StandIn
         Next
         Return result
     End Function
+
+    ''' <summary>
+    ''' Mono's settings provider reads the config file of the entry assembly, and a test host has
+    ''' none, so this gives the part's settings class the values of the part's shipped config,
+    ''' which the test project takes as its own.
+    ''' </summary>
+    Public Sub ApplySettings(ByVal partAssembly As Assembly, ByVal settingsClass As String)
+        Dim section = CType(ConfigurationManager.GetSection("applicationSettings/" & settingsClass), ClientSettingsSection)
+        Dim settings = CType(partAssembly.GetType(settingsClass).GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        For Each setting As SettingElement In section.Settings
+            settings(setting.Name) = setting.Value.ValueXml.InnerText
+        Next
+    End Sub
 
 End Module

@@ -8,7 +8,6 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-Namespace com.obsatro.www
     
     ''' <summary>
     ''' XmlSerializer matches each response element to a property of the same name, case-sensitive,
@@ -228,4 +227,3 @@ Namespace com.obsatro.www
             End Get
         End Property
     End Class
-End Namespace
