@@ -1,4 +1,4 @@
-Imports Cylerel.com.obsatro.www
+Imports WindowsApplication1.com.obsatro.www
 
 Public Class Cylerel
 
