@@ -6,6 +6,33 @@ using System.Xml.Serialization;
 namespace CylerelGatewayProvider.obsatro {
     
     /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.42")]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Web.Services.WebServiceBindingAttribute(Name="PrilaFenSoap", Namespace="https://www.obsatro.com/prilafen/")]
+    public partial class PrilaFen : System.Web.Services.Protocols.SoapHttpClientProtocol {
+        
+        /// <remarks/>
+        public PrilaFen() {
+            string urlSetting = System.Configuration.ConfigurationManager.AppSettings["CylerelGatewayProvider.obsatro.PrilaFen"];
+            if ((urlSetting != null)) {
+                this.Url = urlSetting;
+            }
+            else {
+                this.Url = "https://www.obsatro.com/prilafen/rox.asmx";
+            }
+        }
+        
+        /// <remarks/>
+        [System.Web.Services.Protocols.SoapDocumentMethodAttribute("https://www.obsatro.com/prilafen/ProcessTransaction", RequestNamespace="https://www.obsatro.com/prilafen/", ResponseNamespace="https://www.obsatro.com/prilafen/", Use=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)]
+        public Responses ProcessTransaction(Params objparameters) {
+            object[] results = this.Invoke("ProcessTransaction", new object[] {
+                        objparameters});
+            return ((Responses)(results[0]));
+        }
+    }
+    
+    /// <remarks/>
     [System.SerializableAttribute()]
     [System.ComponentModel.DesignerCategoryAttribute("code")]
     [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://www.obsatro.com/prilafen/")]
@@ -1070,4 +1097,26 @@ namespace CylerelGatewayProvider.obsatro {
     /// <remarks/>
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")]
     public delegate void ProcessTransactionCompletedEventHandler(object sender, ProcessTransactionCompletedEventArgs e);
+    
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.42")]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    public partial class ProcessTransactionCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        private object[] results;
+        
+        internal ProcessTransactionCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+            this.results = results;
+        }
+        
+        /// <remarks/>
+        public Responses Result {
+            get {
+                this.RaiseExceptionIfNecessary();
+                return ((Responses)(this.results[0]));
+            }
+        }
+    }
 }
