@@ -8,7 +8,7 @@
   <form id="form1" runat="server">
     <p><asp:Label ID="MSG" runat="server" /></p>
     <table>
-      <tr><td>TransactionType</td><td><asp:DropDownList ID="TransactionType" runat="server"><asp:ListItem Value="sale">sale</asp:ListItem><asp:ListItem Value="auth">auth</asp:ListItem><asp:ListItem Value="capture">capture</asp:ListItem><asp:ListItem Value="refund">refund</asp:ListItem><asp:ListItem Value="void">void</asp:ListItem><asp:ListItem Value="update">update</asp:ListItem></asp:DropDownList></td></tr>
+      <tr><td>TransactionType</td><td><asp:DropDownList ID="TransactionType" runat="server"><asp:ListItem Value=""></asp:ListItem><asp:ListItem Value="sale">sale</asp:ListItem><asp:ListItem Value="auth">auth</asp:ListItem><asp:ListItem Value="capture">capture</asp:ListItem><asp:ListItem Value="refund">refund</asp:ListItem><asp:ListItem Value="void">void</asp:ListItem><asp:ListItem Value="update">update</asp:ListItem></asp:DropDownList></td></tr>
       <tr><td>GatewayUserName</td><td><asp:TextBox ID="GatewayUserName" runat="server" /></td></tr>
       <tr><td>GatewayPassword</td><td><asp:TextBox ID="GatewayPassword" runat="server" TextMode="Password" /></td></tr>
       <tr><td>PaymentType</td><td><asp:DropDownList ID="PaymentType" runat="server"><asp:ListItem Value="creditcard">creditcard</asp:ListItem><asp:ListItem Value="check">check</asp:ListItem></asp:DropDownList></td></tr>

@@ -67,11 +67,12 @@ Public Class GatewayApiDemoTests
     <Fact>
     Public Sub DeleteCustomerSendsOnlyTheVaultFields()
         Dim user As String = StandIn.NewUser()
-        PostWithContinue(Fields(user, "void", "delete_customer"))
+        PostWithContinue(Fields(user, "", "delete_customer"))
         Dim sent = StandIn.LastRequest(user)
         Assert.Equal("delete_customer", sent("Customer_Vault_Action"))
         Assert.Equal("vault-4", sent("Customer_Vault_ID"))
-        For Each billingOrPayment As String In {"CCNumber", "Amount", "FirstName", "OrderID", "Tracking_Number"}
+        Assert.Equal("", sent("TransactionType"))
+        For Each billingOrPayment As String In {"TransactionID", "PaymentType", "CCNumber", "Amount", "FirstName", "OrderID", "Tracking_Number"}
             Assert.False(sent.ContainsKey(billingOrPayment), billingOrPayment)
         Next
     End Sub
