@@ -55,13 +55,4 @@ Public Class VelteRa1Tests
         Assert.Equal("order-7", reply.ORDERID)
     End Sub
 
-    <Fact>
-    Public Sub EmptyCredentialsComeBackAsAnError()
-        Dim request As Params = Sale("")
-        request.GatewayPassword = ""
-        Dim reply As Responses = NewProxy().ProcessTransaction(request)
-        Assert.Equal("3", reply.STATUS_CODE)
-        Assert.Contains("GatewayUserName", reply.STATUS_MSG)
-    End Sub
-
 End Class

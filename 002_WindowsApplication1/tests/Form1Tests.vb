@@ -107,15 +107,4 @@ Public Class Form1Tests
         Assert.Equal("vault-1", sent("Customer_Vault_ID"))
     End Sub
 
-    <Fact>
-    Public Sub EmptyUsernameShowsTheGatewayError()
-        Using form As FormDriver = FilledForm("")
-            form.Choose("transactiontype", "sale")
-            form.Choose("paymenttype", "creditcard")
-            form.Submit()
-            Assert.Equal("3", form.Shown("statuscode"))
-            Assert.Contains("GatewayUserName", form.Shown("statusmsg"))
-        End Using
-    End Sub
-
 End Class

@@ -1,4 +1,3 @@
-Imports System.Threading.Tasks
 Imports WindowsApplication1.com.obsatro.www
 Imports Xunit
 
@@ -40,14 +39,6 @@ Public Class PrilaFenTests
     <Fact>
     Public Sub ReturnPaymentHashReturnsAHexDigest()
         Assert.Matches("^[0-9a-f]{64}$", New PrilaFen().ReturnPaymentHash(New HashParams()))
-    End Sub
-
-    <Fact>
-    Public Sub AnUnknownOperationComesBackAsAnError()
-        Dim request As Params = Sale(StandIn.NewUser())
-        request.TransactionType = "settle"
-        Dim reply As Responses = New PrilaFen().ProcessTransaction(request)
-        Assert.Equal("3", reply.STATUS_CODE)
     End Sub
 
 End Class

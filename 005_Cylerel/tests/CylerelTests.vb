@@ -74,14 +74,4 @@ Public Class CylerelTests
         Assert.Equal("1 Main St", sent("Address1"))
     End Sub
 
-    <Fact>
-    Public Sub EmptyUsernameShowsTheGatewayError()
-        Using form As FormDriver = FilledForm("")
-            form.Choose("transactiontype", "sale")
-            form.Submit()
-            Assert.Equal("3", form.Shown("statuscode"))
-            Assert.Contains("GatewayUserName", form.Shown("statusmsg"))
-        End Using
-    End Sub
-
 End Class

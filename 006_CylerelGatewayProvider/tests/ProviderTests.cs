@@ -5,7 +5,6 @@ using System.Linq;
 using System.Net;
 using System.Text;
 using System.Web;
-using Asi.iBO.SystemConfig;
 using cylerel.payment;
 using Microsoft.Win32;
 using Xunit;
@@ -24,7 +23,7 @@ namespace CylerelGatewayProvider.Tests
 
         HttpWebResponse Post(string fields, string contact = "c-100")
         {
-            browser.Add(new Cookie("UserID", new Secure().Encrypt(contact), "/", "localhost"));
+            browser.Add(new Cookie("UserID", Convert.ToBase64String(Encoding.UTF8.GetBytes(contact)), "/", "localhost"));
             var request = (HttpWebRequest)WebRequest.Create(Host + "/imis/payment.ashx");
             request.Method = "POST";
             request.AllowAutoRedirect = false;

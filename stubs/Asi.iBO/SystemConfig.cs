@@ -7,11 +7,6 @@ namespace Asi.iBO.SystemConfig
 {
     public class Secure
     {
-        public string Encrypt(string text)
-        {
-            return Convert.ToBase64String(Encoding.UTF8.GetBytes(text));
-        }
-
         public string Decrypt(string text)
         {
             return Encoding.UTF8.GetString(Convert.FromBase64String(text));

@@ -1,7 +1,6 @@
 ' Test helper shared by the Visual Basic test projects: the address of the gateway stand-in,
 ' the test-only calls that switch a gateway user to approve and read back its last request, and
 ' the shipped settings given to the part under test.
-Imports System.Collections.Generic
 Imports System.Configuration
 Imports System.Net
 Imports System.Reflection
