@@ -106,6 +106,37 @@ namespace CylerelGatewayProvider.Tests
             Assert.Equal(before, StandIn(""));
         }
 
+        static void SetGatewayPassword(string password)
+        {
+            RegistryKey key = Registry.LocalMachine.CreateSubKey("Software\\Evrovia");
+            if (password == null)
+                key.DeleteValue("password");
+            else
+                key.SetValue("password", password);
+            key.Close();
+        }
+
+        [Fact]
+        public void EachPaymentReadsTheCredentialsTheRegistryHoldsThen()
+        {
+            string password = (string)Registry.LocalMachine.OpenSubKey("Software\\Evrovia").GetValue("password");
+            try
+            {
+                SetGatewayPassword("new:password");
+                Post("weblogin=IBOGuest").Close();
+                Assert.Equal("new:password", LastGatewayRequest()["GatewayPassword"]);
+
+                SetGatewayPassword(null);
+                NameValueCollection missing = Answer(Post("weblogin=IBOGuest"));
+                Assert.Equal("False", missing["Approved"]);
+                Assert.StartsWith("STATUS_CODE=3&", missing["RawResponse"]);
+            }
+            finally
+            {
+                SetGatewayPassword(password);
+            }
+        }
+
         [Fact]
         public void TheSessionsLoggedInUserIsUsedInsteadOfTheGuestLogin()
         {

@@ -76,10 +76,10 @@ namespace cylerel.payment
 				
 				cred = this.GetCredentialsFromRegistry();
     
-    				words = cred.Split(splitter);
+    				words = cred.Split(splitter, 2);
 
                     pa.GatewayUserName = words[0];
-			    pa.GatewayPassword = words[1];
+			    pa.GatewayPassword = words.Length > 1 ? words[1] : "";
                     pa.PaymentType = "creditcard";
                     pa.FirstName = contact.FirstName;
                     pa.LastName = contact.LastName;
@@ -243,7 +243,7 @@ namespace cylerel.payment
 				{
 					    retValue = userName + ":" + password;
 				}
-                    
+                    nelxKey.Close();
 
                     return retValue;
 
