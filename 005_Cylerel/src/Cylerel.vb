@@ -2,7 +2,7 @@ Imports WindowsApplication1.com.obsatro.www
 
 Public Class Cylerel
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Cylerel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
