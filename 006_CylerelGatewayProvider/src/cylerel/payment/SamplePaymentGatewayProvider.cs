@@ -69,7 +69,6 @@ namespace cylerel.payment
                     obsatro.PrilaFen ra = new obsatro.PrilaFen();
                     obsatro.Params pa = new obsatro.Params();
                     obsatro.Responses re = new obsatro.Responses();
-                    string codes = "";
                     string cred = "";
                     string[] words;
     				char[] splitter = {':'};
